@@ -1,0 +1,7 @@
+Option Strict Off
+Option Explicit On 
+Imports WMPLib
+Partial Public Class fMediaBox
+    Inherits System.Windows.Forms.Form
+
+End Class
