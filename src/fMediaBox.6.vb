@@ -279,8 +279,8 @@ Partial Public Class fMediaBox
             ' Every track goes into this player playlist as well as into lvwPlaylist. Code
             ' elsewhere uses one index for both, so their order must stay the same.
             .newPlaylist("Playlist", "")
-            ' Shuffle and loop stay off in the control. Random mode is tracked in m_bRandomMode
-            ' instead.
+            ' Shuffle and loop start off in the control. Random mode is also tracked in
+            ' m_bRandomMode.
             .settings.setMode("shuffle", False)
             .settings.setMode("loop", False)
         End With
@@ -500,7 +500,8 @@ Partial Public Class fMediaBox
 
     ''' <summary>
     ''' Takes either a path ending in lowercase "jpg", returned as is, or a folder. For a folder it
-    ''' returns the first .jpg that Dir finds, or "" when there is none.
+    ''' returns the first .jpg that Dir finds, joined with the platform's separator that
+    ''' Image.FromFile needs, or "" when there is none.
     ''' </summary>
     Private Function GetCoverImage(ByVal sCoverPath As String) As String
         Dim sCoverFile As String
@@ -511,7 +512,7 @@ Partial Public Class fMediaBox
             ' called inside a Dir loop.
             sCoverFile = Dir(sCoverPath & "\*.jpg")
             If sCoverFile <> "" Then
-                Return sCoverPath & "\" & sCoverFile
+                Return (sCoverPath & "\" & sCoverFile).Replace("\"c, System.IO.Path.DirectorySeparatorChar)
             Else : Return ""
             End If
         Else : Return sCoverPath
