@@ -211,7 +211,8 @@ Partial Public Class fMediaBox
 
         ' Only the "Up" image of the new state is left visible, so the hover handlers swap between
         ' the correct pair.
-        AxWindowsMediaPlayer1.settings.setMode("loop", True)
+        AxWindowsMediaPlayer1.settings.setMode("shuffle", True)
+        m_bRandomMode = True
         picRandomOnUp.BringToFront()
 
         'Swap the "up" cell images
@@ -225,8 +226,9 @@ Partial Public Class fMediaBox
 
     Private Sub picRandomOnDown_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picRandomOnDown.MouseDown
 
-        'Apply the selected shuffle / repeat mode
-        AxWindowsMediaPlayer1.settings.setMode("loop", False)
+        'Apply the selected shuffle mode
+        AxWindowsMediaPlayer1.settings.setMode("shuffle", False)
+        m_bRandomMode = False
         picRandomOffUp.BringToFront()
 
         picRandomOnUp.Visible = False
