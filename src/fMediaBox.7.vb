@@ -762,6 +762,7 @@ Partial Public Class fMediaBox
             ' LoadAlbumList is given the folder with a trailing "\". An empty string means the
             ' user cancelled the picker.
             LoadAlbumList(sFolderPath & "\")
+            lvwTracks.Items.Clear()
         End If
 
     End Sub

@@ -24,10 +24,16 @@ Public Class LibraryTests
     Sub QuickSearchListsTheAlbumsOfThePickedFolder()
         Dim sLibrary As String = MakeLibrary()
         Dim oPlayer As fMediaBox = StartPlayer(sLibrary)
-        AnswerFolderPicker(sLibrary & "A")
+        Press(oPlayer, "picA")
+        oPlayer.treeAlbums.SelectedNode = FindAlbum(oPlayer, "Abba - Gold")
+        AnswerFolderPicker("")
         Press(oPlayer, "picQuickSearch")
-        Assert.Equal(3, oPlayer.treeAlbums.Nodes.Count)
-        Assert.NotNull(FindAlbum(oPlayer, "Abba - Gold"))
+        Assert.Equal(2, oPlayer.lvwTracks.Items.Count)
+
+        AnswerFolderPicker(sLibrary & "A\Artists")
+        Press(oPlayer, "picQuickSearch")
+        Assert.Equal("Disc 1", oPlayer.treeAlbums.Nodes(0).Text)
+        Assert.Equal(0, oPlayer.lvwTracks.Items.Count)
         oPlayer.Close()
     End Sub
 
