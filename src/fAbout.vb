@@ -19,7 +19,6 @@ Public Class fAbout
 
     Private Sub picAboutClose_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picAboutClose.MouseUp
         picAboutClose.BringToFront()
-        ' Disposed rather than hidden, so this instance cannot be shown again.
-        Me.Dispose()
+        Me.Close()
     End Sub
 End Class

@@ -31,8 +31,8 @@ Public Class fClose
     Private Sub btnNoUp_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnNoUp.MouseUp
         btnNoUp.BringToFront()
         m_sResults = "No"
-        ' Hiding rather than disposing keeps Results readable afterwards.
-        Me.Hide()
+        ' A closed modal form is not disposed, so Results stays readable afterwards.
+        Me.Close()
     End Sub
 
     Private Sub btnYesUp_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnYesUp.MouseDown

@@ -38,7 +38,7 @@ Public Class fSettings
             ' give {"mp3", "wma", "avi"}. Spaces around pipes are kept, so "mp3 | wma" gives {"mp3
             ' ", " wma"}.
             mMediaBox.saAllFileTypes = Split(mMediaBox.gAudioFileTypes & "|" & mMediaBox.gVideoFileTypes, "|")
-            Dispose()
+            Close()
         End If
     End Sub
 
@@ -51,7 +51,7 @@ Public Class fSettings
         ' Cancel also requires both paths, so this window only closes through Cancel or Save once
         ' both are set.
         If CheckPaths() Then
-            Dispose()
+            Close()
         End If
     End Sub
 

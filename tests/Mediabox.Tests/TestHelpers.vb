@@ -91,6 +91,23 @@ Module TestHelpers
     End Sub
 
     ''' <summary>
+    ''' Clicks the middle of the control with the real pointer, the button held 0.2 s as a person
+    ''' does, and pumps the message loop until the click has been delivered.
+    ''' </summary>
+    Sub ClickOn(ByVal oControl As Control)
+        Dim oClick As Diagnostics.Process = StartClick(oControl)
+        WaitFor(Function() oClick.HasExited)
+    End Sub
+
+    ''' <summary>
+    ''' Starts that click and returns at once, for a modal dialog's own message loop to take.
+    ''' </summary>
+    Function StartClick(ByVal oControl As Control) As Diagnostics.Process
+        Dim oMiddle As Point = oControl.PointToScreen(New Point(oControl.Width \ 2, oControl.Height \ 2))
+        Return Diagnostics.Process.Start("xdotool", String.Format("mousemove {0} {1} sleep 0.2 mousedown 1 sleep 0.2 mouseup 1 sleep 0.3", oMiddle.X, oMiddle.Y))
+    End Function
+
+    ''' <summary>
     ''' Opens the Abba album and double-clicks its first track, as a user starts playing.
     ''' </summary>
     Sub PlayFirstTrack(ByVal oPlayer As fMediaBox)

@@ -76,6 +76,20 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Sub SettingsFromTheWindowLeaveItWorking()
+        Dim oPlayer As fMediaBox = StartPlayer(MakeLibrary())
+        For Each sButton As String In New String() {"btnCancel", "btnSaveExit"}
+            OnNextDialog(Sub(oDialog) StartClick(oDialog.Controls(sButton)))
+            ClickOn(oPlayer.picSettings)
+            oPlayer.treeAlbums.Nodes.Clear()
+            ClickOn(oPlayer.picA)
+            Assert.Equal(3, oPlayer.treeAlbums.Nodes.Count)
+        Next
+        Assert.Equal(gMP3Path, SavedSetting("MP3Path"))
+        oPlayer.Close()
+    End Sub
+
+    <Fact>
     Sub SavingUpdatesOnlyTheKeysTheFileHolds()
         Dim sOriginal As String = File.ReadAllText(s_sSavedConfig)
         Try
@@ -133,9 +147,11 @@ Public Class WindowTests
     <Fact>
     Sub CloseAsksAndOnlyYesExits()
         Dim oPlayer As fMediaBox = StartPlayer(MakeLibrary())
-        OnNextDialog(Sub(oDialog) Press(oDialog, "btnNoUp"))
-        Press(oPlayer, "picClose")
+        OnNextDialog(Sub(oDialog) StartClick(CType(oDialog, fClose).btnNoUp))
+        ClickOn(oPlayer.picClose)
         Assert.True(oPlayer.Visible)
+        ClickOn(oPlayer.picA)
+        Assert.Equal(3, oPlayer.treeAlbums.Nodes.Count)
 
         OnNextDialog(Sub(oDialog) Press(oDialog, "btnYesUp"))
         Press(oPlayer, "picClose")
@@ -160,16 +176,18 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Sub AboutOpensAndCloses()
+    Sub AboutOpensAndClosesLeavingTheWindowWorking()
         Dim oPlayer As fMediaBox = StartPlayer(MakeLibrary())
         Dim oAbout As Form = Nothing
         OnNextDialog(Sub(oDialog)
                          oAbout = oDialog
-                         Press(oDialog, "picAboutClose")
+                         StartClick(CType(oDialog, fAbout).picAboutClose)
                      End Sub)
-        Press(oPlayer, "picAbout")
+        ClickOn(oPlayer.picAbout)
         Assert.IsType(Of fAbout)(oAbout)
-        Assert.True(oAbout.IsDisposed)
+        Assert.False(oAbout.Visible)
+        ClickOn(oPlayer.picA)
+        Assert.Equal(3, oPlayer.treeAlbums.Nodes.Count)
         oPlayer.Close()
     End Sub
 
