@@ -194,7 +194,7 @@ Partial Public Class fMediaBox
         picSwitchBack.Visible = False
     End Sub
 
-    Private Sub picSwitchBack_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picSwitchBack.MouseUp
+    Private Sub picSwitchBack_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picSwitchBack.MouseUp, picSwitchBackDown.MouseUp
         m_bInMiniMode = False
 
         picSwitchBack.Visible = True
@@ -383,7 +383,7 @@ Partial Public Class fMediaBox
         picCloseMini.Visible = False
     End Sub
 
-    Private Sub picCloseMini_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picCloseMini.MouseUp
+    Private Sub picCloseMini_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picCloseMini.MouseUp, picCloseMiniDown.MouseUp
         picCloseMini.Visible = True
         picCloseMiniDown.Visible = False
         picCloseMini.BringToFront()

@@ -91,6 +91,16 @@ Module TestHelpers
     End Sub
 
     ''' <summary>
+    ''' Presses a button picture that hides itself on MouseDown as Mono delivers it: the release
+    ''' goes to its Down twin, now under the pointer, through the controls' own events.
+    ''' </summary>
+    Sub PressHidingButton(ByVal oUp As Control, ByVal oDown As Control)
+        Dim oArgs As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oUp, New Object() {oArgs})
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oDown, New Object() {oArgs})
+    End Sub
+
+    ''' <summary>
     ''' Clicks the middle of the control with the real pointer, the button held 0.2 s as a person
     ''' does, and pumps the message loop until the click has been delivered.
     ''' </summary>

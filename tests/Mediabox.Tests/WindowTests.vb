@@ -130,14 +130,14 @@ Public Class WindowTests
         Mouse(oPlayer, "pnlMiniMode_MouseMove", 90, 90)
         Assert.Equal(New Point(330, 320), oPlayer.Location)
 
-        Press(oPlayer, "picSwitchBack")
+        PressHidingButton(oPlayer.picSwitchBack, oPlayer.picSwitchBackDown)
         Assert.False(oPlayer.TopMost)
         Assert.Equal(840, oPlayer.Height)
         Assert.False(oPlayer.pnlMiniMode.Visible)
 
         Press(oPlayer, "picMinimodeUp")
         Assert.Equal(New Point(330, 320), oPlayer.Location)
-        Press(oPlayer, "picCloseMini")
+        PressHidingButton(oPlayer.picCloseMini, oPlayer.picCloseMiniDown)
         Assert.Equal("330", SavedSetting("MiniX"))
         Assert.Equal("320", SavedSetting("MiniY"))
         Assert.Equal("300", SavedSetting("MiniPlaylistHeight"))
