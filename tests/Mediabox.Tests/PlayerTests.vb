@@ -193,9 +193,11 @@ Public Class PlayerTests
         Mouse(oPlayer, "picVideoOffDown_MouseDown")
         Assert.True(oPlayer.AxWindowsMediaPlayer1.Visible)
         Assert.Equal(oPlayer.lvwPlaylist.Height + 45, oPlayer.AxWindowsMediaPlayer1.Height)
+        Assert.Equal(oPlayer.lvwPlaylist.Left, oPlayer.AxWindowsMediaPlayer1.Left)
         Assert.False(oPlayer.picVideoOffUp.Visible)
         Mouse(oPlayer, "picVideoOnUp_MouseDown")
         Assert.Equal(45, oPlayer.AxWindowsMediaPlayer1.Height)
+        Assert.True(oPlayer.pnlPlayer.Bounds.Contains(oPlayer.AxWindowsMediaPlayer1.Bounds))
         Assert.True(oPlayer.picVideoOffUp.Visible)
         oPlayer.Close()
     End Sub

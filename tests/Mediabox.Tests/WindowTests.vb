@@ -112,6 +112,7 @@ Public Class WindowTests
     Sub MiniModeOpensItsPlaylistDragsSwitchesBackAndClosesSavingItsPlace()
         Dim oPlayer As fMediaBox = StartPlayer(MakeLibrary())
         PlayFirstTrack(oPlayer)
+        Dim oFullSize As Size = oPlayer.Size
         Press(oPlayer, "picMinimodeUp")
         Assert.True(oPlayer.TopMost)
         Assert.Equal(New Point(300, 300), oPlayer.Location)
@@ -132,7 +133,7 @@ Public Class WindowTests
 
         PressHidingButton(oPlayer.picSwitchBack, oPlayer.picSwitchBackDown)
         Assert.False(oPlayer.TopMost)
-        Assert.Equal(840, oPlayer.Height)
+        Assert.Equal(oFullSize, oPlayer.Size)
         Assert.False(oPlayer.pnlMiniMode.Visible)
 
         Press(oPlayer, "picMinimodeUp")
