@@ -36,8 +36,8 @@ Public Class fNoSettings
 
         m_sResults = "OK"
 
-        ' Hiding keeps the form and Results available to the caller.
-        Me.Hide()
+        ' A closed modal form is not disposed, so Results stays available to the caller.
+        Me.Close()
     End Sub
 
 #End Region

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.Xml
 
 ''' <summary>
@@ -26,6 +27,34 @@ Public Class WindowTests
         Assert.Equal(New String() {"mp3", "wma", "mpg", "avi", "wmv"}, saAllFileTypes)
         Assert.Equal(300, CInt(GetPrivate(oPlayer, "m_iMiniModePlaylistHeight")))
         oPlayer.Close()
+    End Sub
+
+    <Fact>
+    Sub FirstStartAsksForTheSettingsAndThenWorks()
+        Dim sLibrary As String = MakeLibrary()
+        ' Mono reads the settings file once, into the Configuration that its configuration system
+        ' keeps; the setting is emptied there, as a first start finds it.
+        Dim oSystem As Object = GetType(Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing)
+        Dim oMP3Path As Configuration.KeyValueConfigurationElement = CType(GetPrivate(oSystem, "cfg"), Configuration.Configuration).AppSettings.Settings("MP3Path")
+        oMP3Path.Value = ""
+        Try
+            OnNextDialog(Sub(oNoSettings)
+                             OnNextDialog(Sub(oDialog)
+                                              CType(oDialog, fSettings).txtMP3Path.Text = sLibrary
+                                              StartClick(CType(oDialog, fSettings).btnSaveExit)
+                                          End Sub)
+                             StartClick(CType(oNoSettings, fNoSettings).btnOKUp)
+                         End Sub)
+            Dim oPlayer As New fMediaBox()
+            oPlayer.Show()
+            Application.DoEvents()
+            Assert.Equal(sLibrary, SavedSetting("MP3Path"))
+            ClickOn(oPlayer.picA)
+            Assert.Equal(3, oPlayer.treeAlbums.Nodes.Count)
+            oPlayer.Close()
+        Finally
+            oMP3Path.Value = "music\"
+        End Try
     End Sub
 
     <Fact>
