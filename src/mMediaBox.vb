@@ -31,11 +31,11 @@ Module mMediaBox
         Dim strbldr As StringBuilder = New StringBuilder()
         strbldr.Append(sOutput)
         strbldr.Append(Constants.vbCrLf)
-        ' ASCII gives one byte per character, so the byte count equals strbldr.Length.
-        ' Non-ASCII characters are written as "?".
-        Dim utf8 As Encoding = Encoding.ASCII
+        ' UTF-8, which the load routine's File.OpenText reads back. A character outside ASCII
+        ' takes more than one byte, so the byte count is written, not strbldr.Length.
+        Dim utf8 As Encoding = Encoding.UTF8
         Dim bytes As Byte() = utf8.GetBytes(strbldr.ToString())
-        fs.Write(bytes, 0, (strbldr.Length))
+        fs.Write(bytes, 0, (bytes.Length))
         fs.Close()
 
 ' This label is reached both after a normal write and after an error. Both paths leave without
@@ -112,9 +112,9 @@ PlaylistErr:
         Dim strbldr As StringBuilder = New StringBuilder()
         strbldr.Append(sOutput)
         strbldr.Append(Constants.vbCrLf)
-        Dim utf8 As Encoding = Encoding.ASCII
+        Dim utf8 As Encoding = Encoding.UTF8
         Dim bytes As Byte() = utf8.GetBytes(strbldr.ToString())
-        fs.Write(bytes, 0, (strbldr.Length))
+        fs.Write(bytes, 0, (bytes.Length))
         fs.Close()
 
 LogErr:

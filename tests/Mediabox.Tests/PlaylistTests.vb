@@ -154,6 +154,12 @@ Public Class PlaylistTests
         Dim oPlayer As fMediaBox = PlayerWithThreeRows()
         Dim sFolder As String = gPlaylistPath.TrimEnd("\"c)
         Dim sFile As String = Path.Combine(sFolder, "mix.mpl")
+        Dim sAccented As String = "03 F" & ChrW(&HEA) & "te.mp3"
+        Dim sAlbum As String = FindAlbum(oPlayer, "Abba - Gold").Tag.ToString()
+        File.Copy(sAlbum & "\02 Waterloo.mp3", sAlbum & "\" & sAccented)
+        oPlayer.treeAlbums.SelectedNode = FindAlbum(oPlayer, "Abba - Gold")
+        oPlayer.lvwTracks.Items(IndexOfTrack(oPlayer, sAccented)).Selected = True
+        Press(oPlayer, "picAddToPlaylistUp")
 
         ' The missing playlist folder is offered and made; saving twice replaces the file.
         OnNextDialog(Sub(oBox)
@@ -165,15 +171,22 @@ Public Class PlaylistTests
         AnswerFileDialog(oPlayer.sfdPlaylist, sFile, True)
         Press(oPlayer, "picSavePlaylist")
         Dim aLines() As String = File.ReadAllLines(sFile)
-        Assert.Equal(3, aLines.Length)
+        Assert.Equal(4, aLines.Length)
         Assert.Equal(oPlayer.lvwPlaylist.Items(0).SubItems(3).Text & "|" & oPlayer.lvwPlaylist.Items(0).SubItems(4).Text, aLines(0))
 
         Press(oPlayer, "picRemoveAll")
         AnswerFileDialog(oPlayer.ofdPlaylist, sFile)
         Press(oPlayer, "picLoadPlaylist")
-        Assert.Equal("Dancing Queen,Waterloo,La Femme", Titles(oPlayer))
+        Assert.Equal("Dancing Queen,Waterloo,La Femme,Waterloo", Titles(oPlayer))
         Assert.EndsWith("cover.jpg", oPlayer.lvwPlaylist.Items(1).SubItems(4).Text)
         Assert.Equal("", oPlayer.lvwPlaylist.Items(2).SubItems(4).Text)
+        Assert.EndsWith(sAccented, oPlayer.lvwPlaylist.Items(3).SubItems(3).Text)
+        AssertSameOrder(oPlayer)
+
+        ' Loaded over rows that are held, the first track's URL gives the player a new list.
+        AnswerFileDialog(oPlayer.ofdPlaylist, sFile)
+        Press(oPlayer, "picLoadPlaylist")
+        Assert.Equal(4, oPlayer.lvwPlaylist.Items.Count)
         AssertSameOrder(oPlayer)
         oPlayer.Close()
     End Sub
