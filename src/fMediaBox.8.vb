@@ -256,8 +256,6 @@ Partial Public Class fMediaBox
     End Sub
 
     Private Sub picPlayUp_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picPlayUp.MouseUp
-        ' Restores the volume stored by the last pause.
-        AxWindowsMediaPlayer1.settings.volume = m_iVolumeLevel
         AxWindowsMediaPlayer1.Ctlcontrols.play()
         picPauseUp.BringToFront()
     End Sub
@@ -268,7 +266,7 @@ Partial Public Class fMediaBox
 
     Private Sub picPauseUp_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picPauseUp.MouseUp
         AxWindowsMediaPlayer1.Ctlcontrols.pause()
-        ' The volume is stored after pausing so that the next play restores it.
+        ' The volume is stored after pausing. Play leaves the volume as the user has set it.
         m_iVolumeLevel = AxWindowsMediaPlayer1.settings.volume
         picPlayUp.BringToFront()
     End Sub
