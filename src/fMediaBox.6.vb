@@ -617,6 +617,10 @@ Partial Public Class fMediaBox
         Dim sDirTemp As String
         'Check whether any directories exist as there may be no cover image.
         sDirTemp = Dir(sDir & "\", 16)
+        ' Windows gives the "." and ".." entries first, and they are not other directories.
+        Do While sDirTemp = "." Or sDirTemp = ".."
+            sDirTemp = Dir()
+        Loop
         If (sDirTemp <> "") And ((GetAttr(sDir & "\" & sDirTemp) And FileAttribute.Directory) = FileAttribute.Directory) Then
             'There's another directory here, so don't show a directory cover.
             picAlbumCover.Visible = False
