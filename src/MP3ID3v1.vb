@@ -3,7 +3,8 @@ Imports System.Text
 
 ''' <summary>
 ''' Reads a file's ID3v1 tag: the last 128 bytes, "TAG" then the title, artist and album in 30
-''' single-byte characters each. A file without the tag gives "" for all three.
+''' single-byte characters each. A file without the tag, or one that is gone, gives "" for all
+''' three.
 ''' </summary>
 Public Class MP3ID3v1
 
@@ -17,6 +18,7 @@ Public Class MP3ID3v1
     Public Sub New(ByVal sFileName As String)
         Dim baTag(TAG_SIZE - 1) As Byte
 
+        If Not File.Exists(sFileName) Then Exit Sub
         Using oStream As FileStream = File.OpenRead(sFileName)
             If oStream.Length < TAG_SIZE Then Exit Sub
             oStream.Seek(-TAG_SIZE, SeekOrigin.End)

@@ -183,7 +183,9 @@ Public Class PlaylistTests
         Assert.EndsWith(sAccented, oPlayer.lvwPlaylist.Items(3).SubItems(3).Text)
         AssertSameOrder(oPlayer)
 
-        ' Loaded over rows that are held, the first track's URL gives the player a new list.
+        ' Loaded over rows that are held, the first track's URL gives the player a new list. A
+        ' track that is gone since keeps its row.
+        File.Delete(sAlbum & "\" & sAccented)
         AnswerFileDialog(oPlayer.ofdPlaylist, sFile)
         Press(oPlayer, "picLoadPlaylist")
         Assert.Equal(4, oPlayer.lvwPlaylist.Items.Count)
