@@ -1,3 +1,7 @@
+Option Strict Off
+Option Explicit On
+Imports WMPLib
+Imports System.Net.Sockets
 Imports System.ComponentModel
 Imports System.Threading
 Imports System.Data.SqlClient
