@@ -595,7 +595,7 @@ Partial Public Class fMediaBox
         Dim packName As String
         Dim myItem As ListViewItem
 
-        packName = Dir(sDir.ToString & "\")
+        packName = Dir(sDir & "\")
 
         Do Until packName = ""
             'Save the file names in case they
@@ -627,9 +627,9 @@ Partial Public Class fMediaBox
         Else
             picAlbumCover.Visible = True
             'Only show a list cover if there is an image file for it.
-            If GetCoverImage(sDir.ToString) <> "" Then
+            If GetCoverImage(sDir) <> "" Then
                 ' Image.FromFile keeps the jpg file open while the image is in use.
-                picAlbumCover.Image = Image.FromFile(GetCoverImage(sDir.ToString))
+                picAlbumCover.Image = Image.FromFile(GetCoverImage(sDir))
             Else : picAlbumCover.Image = imgListAlbumCover.Images(0)
             End If
         End If

@@ -109,7 +109,7 @@ Partial Public Class fMediaBox
     End Sub
 
     Private Sub picProgressPeek_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picProgressPeek.MouseDown
-        Dim iClick As Object
+        Dim iClick As Integer
         Dim iTotalWidth As Integer
         Dim iWidth As Double
         Dim dDuration As Double
@@ -123,7 +123,7 @@ Partial Public Class fMediaBox
 
         iTotalWidth = picProgress.Width
 
-        iWidth = CDbl(iClick / iTotalWidth)
+        iWidth = iClick / iTotalWidth
 
         If dDuration = 0 Then Exit Sub
 
@@ -131,7 +131,7 @@ Partial Public Class fMediaBox
     End Sub
 
     Private Sub picProgress_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picProgress.MouseDown
-        Dim iClick As Object
+        Dim iClick As Integer
         Dim iTotalWidth As Integer
         Dim iWidth As Double
         Dim dDuration As Double
@@ -140,7 +140,7 @@ Partial Public Class fMediaBox
         dDuration = AxWindowsMediaPlayer1.currentMedia.duration
         iTotalWidth = picProgress.Width
         ' For example, a click at 100 on a 400 px bar of a 200 s track seeks to 50 s.
-        iWidth = CDbl(iClick / iTotalWidth)
+        iWidth = iClick / iTotalWidth
 
         If dDuration = 0 Then Exit Sub
 
@@ -183,8 +183,8 @@ Partial Public Class fMediaBox
         If lvwPlaylist.Items.Count > 0 Then
             ' SubItems(5) and SubItems(1) are read from the current track. Each row needs at least
             ' six sub-items, and m_iCurrentTrackIndex must lie within the list.
-            lblAlbumName.Text = lvwPlaylist.Items(CInt(m_iCurrentTrackIndex)).SubItems(5).Text
-            lblTrackName.Text = lvwPlaylist.Items(CInt(m_iCurrentTrackIndex)).SubItems(1).Text
+            lblAlbumName.Text = lvwPlaylist.Items(m_iCurrentTrackIndex).SubItems(5).Text
+            lblTrackName.Text = lvwPlaylist.Items(m_iCurrentTrackIndex).SubItems(1).Text
         End If
     End Sub
 
@@ -230,9 +230,9 @@ Partial Public Class fMediaBox
             .Width = 503
             .Height = 296
             .Location = New Point(697, 416)
-            .Columns(CInt(0)).Width = 210
-            .Columns(CInt(1)).Width = 220
-            .Columns(CInt(2)).Width = 55
+            .Columns(0).Width = 210
+            .Columns(1).Width = 220
+            .Columns(2).Width = 55
             .Font = New Font("Tahoma", 8, FontStyle.Regular)
         End With
 
@@ -320,16 +320,15 @@ Partial Public Class fMediaBox
 
         If m_bMiniPlaylistOpen = False Then
 
-            Dim iTopLeft As Integer = Me.Top
             Dim iDesiredHeight As Integer
 
             With lvwPlaylist
 
                 .Width = Me.Width
-                .Columns(CInt(0)).Width = 180
+                .Columns(0).Width = 180
                 ' The three columns total Me.Width - 20, since 180 + 60 - 260 = -20.
-                .Columns(CInt(1)).Width = CInt(Me.Width - 260)
-                .Columns(CInt(2)).Width = 60
+                .Columns(1).Width = Me.Width - 260
+                .Columns(2).Width = 60
 
                 ' With the playlist closed Me.Height equals MINI_MODE_HEIGHT, so this reduces to
                 ' m_iMiniModePlaylistHeight. For example, a height of 300 gives a 300 px list

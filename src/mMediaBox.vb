@@ -33,9 +33,8 @@ Module mMediaBox
         strbldr.Append(Constants.vbCrLf)
         ' UTF-8, which the load routine's File.OpenText reads back. A character outside ASCII
         ' takes more than one byte, so the byte count is written, not strbldr.Length.
-        Dim utf8 As Encoding = Encoding.UTF8
-        Dim bytes As Byte() = utf8.GetBytes(strbldr.ToString())
-        fs.Write(bytes, 0, (bytes.Length))
+        Dim bytes As Byte() = Encoding.UTF8.GetBytes(strbldr.ToString())
+        fs.Write(bytes, 0, bytes.Length)
         fs.Close()
 
 ' This label is reached both after a normal write and after an error. Both paths leave without
@@ -112,9 +111,8 @@ PlaylistErr:
         Dim strbldr As StringBuilder = New StringBuilder()
         strbldr.Append(sOutput)
         strbldr.Append(Constants.vbCrLf)
-        Dim utf8 As Encoding = Encoding.UTF8
-        Dim bytes As Byte() = utf8.GetBytes(strbldr.ToString())
-        fs.Write(bytes, 0, (bytes.Length))
+        Dim bytes As Byte() = Encoding.UTF8.GetBytes(strbldr.ToString())
+        fs.Write(bytes, 0, bytes.Length)
         fs.Close()
 
 LogErr:
