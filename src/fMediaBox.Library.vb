@@ -616,7 +616,7 @@ Partial Public Class fMediaBox
 
         Dim sDirTemp As String
         'Check whether any directories exist as there may be no cover image.
-        sDirTemp = Dir(sDir & "\", 16)
+        sDirTemp = Dir(sDir & "\", FileAttribute.Directory)
         ' Windows gives the "." and ".." entries first, and they are not other directories.
         Do While sDirTemp = "." Or sDirTemp = ".."
             sDirTemp = Dir()

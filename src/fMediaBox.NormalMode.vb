@@ -98,7 +98,7 @@ Partial Public Class fMediaBox
     Private Sub lvwPlaylist_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvwPlaylist.KeyDown
 
         'Is the user pressing the delete button ?
-        If e.KeyValue = 46 Then
+        If e.KeyCode = Keys.Delete Then
 
             'Remove selected tracks from the playlist
             For i = 0 To lvwPlaylist.SelectedItems.Count - 1
