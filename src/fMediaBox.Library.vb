@@ -592,22 +592,22 @@ Partial Public Class fMediaBox
         'Clear the tracks list
         lvwTracks.Items.Clear()
 
-        Dim packName As String
+        Dim sFileName As String
         Dim myItem As ListViewItem
 
-        packName = Dir(sDir & "\")
+        sFileName = Dir(sDir & "\")
 
-        Do Until packName = ""
+        Do Until sFileName = ""
             'Save the file names in case they
             ' are needed later.
-            If IsFileExtensionOK(Strings.Right(packName, 3)) Then
-                If IsVideoFile(Strings.Right(packName, 3)) Then
-                    myItem = lvwTracks.Items.Add(packName, 2)
-                Else : myItem = lvwTracks.Items.Add(packName, 1)
+            If IsFileExtensionOK(Strings.Right(sFileName, 3)) Then
+                If IsVideoFile(Strings.Right(sFileName, 3)) Then
+                    myItem = lvwTracks.Items.Add(sFileName, 2)
+                Else : myItem = lvwTracks.Items.Add(sFileName, 1)
                 End If
-                myItem.Tag = sDir & "\" & packName
+                myItem.Tag = sDir & "\" & sFileName
             End If
-            packName = Dir()
+            sFileName = Dir()
         Loop
 
         ' Any error while finding or loading the cover ends the function. The track list is

@@ -83,14 +83,14 @@ Partial Public Class fMediaBox
     End Sub
 
     Private Sub timerProgress_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timerProgress.Tick
-        Dim iTotalWidth As Double
+        Dim iTotalWidth As Integer
         Dim dDuration As Double
         With AxWindowsMediaPlayer1.currentMedia
             dDuration = .duration
             iTotalWidth = picProgress.Width
         End With
 
-        Dim iWidth As Double
+        Dim dFraction As Double
 
         ' A zero duration would make the fraction infinite or NaN, and CInt would then throw, so
         ' the bar is left as it is.
@@ -98,20 +98,20 @@ Partial Public Class fMediaBox
 
         ' The fraction played is taken from the control itself on every tick, so a seek shows on
         ' the next tick with no extra bookkeeping.
-        iWidth = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition / dDuration
+        dFraction = AxWindowsMediaPlayer1.Ctlcontrols.currentPosition / dDuration
 
         ' picProgressPeek covers the unplayed part of the bar. For example, a 400 px bar, 30 s
         ' played of a 120 s track: fraction 0.25, so the peek is 300 px wide and starts 100 px
         ' right of the bar's left edge.
-        picProgressPeek.Width = CInt(iTotalWidth - (iTotalWidth * iWidth))
-        picProgressPeek.Left = CInt(picProgress.Left + (iTotalWidth * iWidth))
+        picProgressPeek.Width = CInt(iTotalWidth - (iTotalWidth * dFraction))
+        picProgressPeek.Left = CInt(picProgress.Left + (iTotalWidth * dFraction))
 
     End Sub
 
     Private Sub picProgressPeek_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picProgressPeek.MouseDown
         Dim iClick As Integer
         Dim iTotalWidth As Integer
-        Dim iWidth As Double
+        Dim dFraction As Double
         Dim dDuration As Double
 
         ' e.X is relative to the peek, so the peek's offset from the bar is added to get the click
@@ -123,28 +123,28 @@ Partial Public Class fMediaBox
 
         iTotalWidth = picProgress.Width
 
-        iWidth = iClick / iTotalWidth
+        dFraction = iClick / iTotalWidth
 
         If dDuration = 0 Then Exit Sub
 
-        AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = iWidth * dDuration
+        AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = dFraction * dDuration
     End Sub
 
     Private Sub picProgress_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picProgress.MouseDown
         Dim iClick As Integer
         Dim iTotalWidth As Integer
-        Dim iWidth As Double
+        Dim dFraction As Double
         Dim dDuration As Double
 
         iClick = e.X
         dDuration = AxWindowsMediaPlayer1.currentMedia.duration
         iTotalWidth = picProgress.Width
         ' For example, a click at 100 on a 400 px bar of a 200 s track seeks to 50 s.
-        iWidth = iClick / iTotalWidth
+        dFraction = iClick / iTotalWidth
 
         If dDuration = 0 Then Exit Sub
 
-        AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = iWidth * dDuration
+        AxWindowsMediaPlayer1.Ctlcontrols.currentPosition = dFraction * dDuration
     End Sub
 
     Private Sub picMinimodeUp_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picMinimodeUp.MouseUp

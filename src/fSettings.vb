@@ -67,9 +67,9 @@ Public Class fSettings
 
     Private Function SaveConfig() As Object
         Dim xmlNode As Xml.XmlNode
-        Dim SystemDirectory As String = mMediaBox.GetSystemDirectory()
+        Dim AssemblyPath As String = mMediaBox.GetAssemblyPath()
         Dim objConfigXml As Xml.XmlDocument = New Xml.XmlDocument
-        objConfigXml.Load(SystemDirectory & ".config")
+        objConfigXml.Load(AssemblyPath & ".config")
 
         ' Only existing "add" entries with a matching key are updated. A key missing from the file
         ' is not added, so that setting is not saved.
@@ -84,7 +84,7 @@ Public Class fSettings
             End With
         Next xmlNode
 
-        objConfigXml.Save(SystemDirectory & ".config")
+        objConfigXml.Save(AssemblyPath & ".config")
 
     End Function
 

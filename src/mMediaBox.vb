@@ -50,11 +50,11 @@ PlaylistErr:
 
 #Region "System functions"
 
-#Region "Get System Directory"
-    Public Function GetSystemDirectory() As String
+#Region "Get Assembly Path"
+    Public Function GetAssemblyPath() As String
         Dim oAssembly As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly
-        Dim sSystemDirectory As String = oAssembly.Location
-        Return sSystemDirectory
+        Dim sAssemblyPath As String = oAssembly.Location
+        Return sAssemblyPath
     End Function
 #End Region
 
@@ -130,9 +130,9 @@ LogErr:
 #Region "Save Mini Mode Configuration"
     Function SaveMiniModeConfig(ByVal iX As Integer, ByVal iY As Integer, ByVal iMiniModePlaylistHeight As Integer)
         Dim oNode As XmlNode
-        Dim sPath As String = GetSystemDirectory()
+        Dim sPath As String = GetAssemblyPath()
         Dim oXMLDocument As New XmlDocument
-        ' GetSystemDirectory returns the assembly file path, so "C:\App\Player.exe" becomes
+        ' GetAssemblyPath returns the assembly file path, so "C:\App\Player.exe" becomes
         ' "C:\App\Player.exe.config".
         oXMLDocument.Load(sPath & ".config")
         ' Only existing "add" entries with a matching key are updated. Keys missing from the
